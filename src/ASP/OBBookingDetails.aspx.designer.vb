@@ -10,6 +10,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class emr_obbookingdetails_aspx
         Inherits Global.EMR_OBBookingDetails
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -290,15 +291,15 @@ Namespace ASP
             Dim parser As IParserAccessor = divControl
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(7388, 700, True))
             parser.AddParsedSubObject(Me.__BuildControllblHBloodGroup())
-            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        "))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf & "                                    <td class=""td1 PR20"">Wife" & vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        "))
             parser.AddParsedSubObject(Me.__BuildControllblWBloodGroup())
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8088, 318, True))
             parser.AddParsedSubObject(Me.__BuildControllblHRHStatus())
-            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        "))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf & "                                    <td class=""td1 PR20"">Wife" & vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        "))
             parser.AddParsedSubObject(Me.__BuildControllblWRHStatus())
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8406, 324, True))
             parser.AddParsedSubObject(Me.__BuildControllblHAge())
-            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        "))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    </td>" & vbCrLf & "                                    <td class=""td1 PR20"">Wife" & vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        "))
             parser.AddParsedSubObject(Me.__BuildControllblWAge())
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8730, 667, True))
             parser.AddParsedSubObject(Me.__BuildControllblReligion())
