@@ -28,7 +28,7 @@ build() {
 }
 
 database() {
-  pg_ctlcluster "$(pg_lsclusters -h | awk 'NR == 1 { print $1 }')" main start 2>/dev/null || true
+  pg_ctlcluster "$(pg_lsclusters -h | awk 'NR == 1 { print $1 }')" main start > /dev/null 2>&1 || true
   su postgres -c "psql -q -v ON_ERROR_STOP=1" <<'SQL'
 DROP DATABASE IF EXISTS emr;
 DO $$ BEGIN IF NOT EXISTS (SELECT FROM pg_roles WHERE rolname = 'emr') THEN CREATE ROLE emr LOGIN PASSWORD 'emr'; END IF; END $$;

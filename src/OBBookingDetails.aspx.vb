@@ -87,6 +87,15 @@ Partial Class EMR_OBBookingDetails
             gfunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
+    ''' <summary>The doctor lookup's list: every doctor's name (label) and code.</summary>
+    <System.Web.Services.WebMethod()>
+    Public Shared Function GetDoctors() As Object
+        Dim doctors As New List(Of Object)
+        For Each dr As DataRow In New DoctorBLL().GetDatatable("", "", "", "").Rows
+            doctors.Add(New With {.label = dr("DocName").ToString, .code = dr("do_code").ToString})
+        Next
+        Return doctors
+    End Function
     Private Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)
 
         If addScriptTag Then
