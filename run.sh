@@ -6,7 +6,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 PORT=${PORT:-8080}
 SITE=$PWD/site
-export MONO_IOMAP=all
+STARTED_PG=
 
 build() {
   dotnet build src/App.vbproj -nologo -v q
@@ -28,7 +28,9 @@ build() {
 }
 
 database() {
-  pg_ctlcluster "$(pg_lsclusters -h | awk 'NR == 1 { print $1 }')" main start > /dev/null 2>&1 || true
+  local cluster
+  cluster=$(pg_lsclusters -h | awk 'NR == 1 { print $1 }')
+  if pg_ctlcluster "$cluster" main start > /dev/null 2>&1; then STARTED_PG=$cluster; fi
   su postgres -c "psql -q -v ON_ERROR_STOP=1" <<'SQL'
 DROP DATABASE IF EXISTS emr;
 DO $$ BEGIN IF NOT EXISTS (SELECT FROM pg_roles WHERE rolname = 'emr') THEN CREATE ROLE emr LOGIN PASSWORD 'emr'; END IF; END $$;
@@ -61,7 +63,7 @@ CONF
   FASTCGI=$!
   nginx -c "$SITE/nginx.conf" &
   NGINX=$!
-  trap 'kill $FASTCGI $NGINX 2>/dev/null || true' EXIT
+  trap 'kill $FASTCGI $NGINX 2>/dev/null; [ -z "$STARTED_PG" ] || pg_ctlcluster "$STARTED_PG" main stop' EXIT
   for _ in $(seq 60); do
     curl -s -o /dev/null "http://127.0.0.1:$PORT/SignIn.ashx" && return
     sleep 1
