@@ -63,7 +63,7 @@ CONF
   FASTCGI=$!
   nginx -c "$SITE/nginx.conf" &
   NGINX=$!
-  trap 'kill $FASTCGI $NGINX 2>/dev/null; [ -z "$STARTED_PG" ] || pg_ctlcluster "$STARTED_PG" main stop' EXIT
+  trap 'kill $FASTCGI $NGINX 2>/dev/null || true; [ -z "$STARTED_PG" ] || pg_ctlcluster "$STARTED_PG" main stop' EXIT
   for _ in $(seq 60); do
     curl -s -o /dev/null "http://127.0.0.1:$PORT/SignIn.ashx" && return
     sleep 1
