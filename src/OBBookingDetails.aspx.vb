@@ -37,12 +37,12 @@ Partial Class EMR_OBBookingDetails
                     lblMsg.InnerText = "Room booking completed"
                     divCancel.Visible = True
                 End If
-                lblHBloodGroup.InnerText = dr("SPBG")
-                lblWBloodGroup.InnerText = dr("PATBG")
-                lblHRHStatus.InnerText = dr("SPRH")
-                lblWRHStatus.InnerText = dr("PATRH")
-                lblHAge.InnerText = dr("SPMAGE")
-                lblWAge.InnerText = dr("PATMAGE")
+                lblHBloodGroup.InnerText = dr("SPBG").ToString
+                lblWBloodGroup.InnerText = dr("PATBG").ToString
+                lblHRHStatus.InnerText = dr("SPRH").ToString
+                lblWRHStatus.InnerText = dr("PATRH").ToString
+                lblHAge.InnerText = dr("SPMAGE").ToString
+                lblWAge.InnerText = dr("PATMAGE").ToString
                 lblReligion.InnerText = ":  " & dr("RLC_DESC")
                 lblHusEducation.InnerText = ":  " & dr("SPQUALI")
                 lblWifeeducation.InnerText = ":  " & dr("PATQUALI")
@@ -190,6 +190,7 @@ Partial Class EMR_OBBookingDetails
             End If
         Catch ex As Exception
             gFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Failed to Save/Update  room booking');", False)
         End Try
     End Sub
 

@@ -10,7 +10,8 @@ INSERT INTO patient VALUES
     ('P1006', 'O+', 'Positive', 22, 'BCA', 'Designer', '9800000006', '0471-200006', 'A+', 'Positive', 26, 'BCA', 'Programmer', '9810000006', 'Hindu'),
     ('P1007', 'A-', 'Negative', 28, 'LLB', 'Lawyer', '9800000007', '0471-200007', 'AB+', 'Positive', 32, 'LLB', 'Lawyer', '9810000007', 'Muslim'),
     ('P1008', 'B+', 'Positive', 24, 'BA', 'Artist', '9800000008', '0471-200008', 'O-', 'Negative', 27, 'BA', 'Writer', '9810000008', 'Hindu'),
-    ('P1009', 'O+', 'Positive', 25, 'BBA', 'Banker', '9800000009', '0471-200009', 'B+', 'Positive', 29, 'BBA', 'Banker', '9810000009', 'Christian');
+    ('P1009', 'O+', 'Positive', 25, 'BBA', 'Banker', '9800000009', '0471-200009', 'B+', 'Positive', 29, 'BBA', 'Banker', '9810000009', 'Christian'),
+    ('P1010', 'A+', 'Positive', 23, 'BA', 'Tailor', '9800000010', '0471-200010', NULL, NULL, NULL, '', '', '', 'Hindu');
 
 -- Visits that can send a request (notes saved) and one whose notes are not saved.
 INSERT INTO op_consultation (opn_key, visit_no, pt_no, do_code) VALUES
@@ -26,12 +27,14 @@ INSERT INTO visit_request (vrq_slno, pt_no, do_code, req_by_docode, vrd_visitdat
     (5, 'P1004', 'D003', 'D001', '2026-12-05', '2026-11-20', 'P', 'V1004', 'N'),
     (6, 'P1005', 'D002', 'D001', '2026-12-28', '2026-12-15', 'P', 'V1005', 'N'),
     (7, 'P1008', 'D003', 'D001', '2026-12-22', '2026-12-02', 'P', 'V1008', 'N'),
-    (8, 'P1009', 'D002', 'D001', '2026-12-28', '2026-12-15', 'P', 'V1009', 'N');
-SELECT setval('visit_request_vrq_slno_seq', 8);
+    (8, 'P1009', 'D002', 'D001', '2026-12-28', '2026-12-15', 'P', 'V1009', 'N'),
+    (9, 'P1010', 'D001', 'D001', '2026-12-24', '2026-12-04', 'P', 'V1010', 'N');
+SELECT setval('visit_request_vrq_slno_seq', 9);
 
 INSERT INTO ob_booking (vrq_slno, pt_no, do_code, obd_bookeddt, status, cancel_reason) VALUES
     (2, 'P1001', 'D002', '2026-12-02', '', ''),
     (3, 'P1002', 'D002', '2026-11-27', 'H', 'High blood pressure'),
     (4, 'P1003', 'D003', '2026-11-28', 'R', 'Moving to another city'),
     (5, 'P1004', 'D003', '2026-11-21', 'A', ''),
-    (7, 'P1008', 'D003', '2026-12-03', '', '');
+    (7, 'P1008', 'D003', '2026-12-03', '', ''),
+    (9, 'P1010', 'D001', '2026-12-05', '', '');

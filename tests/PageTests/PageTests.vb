@@ -47,6 +47,14 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub ShowsABookingWhoseHusbandsDetailsAreNotRecorded()
+        Dim page = PageClient.SignedIn("P1010")
+        Assert.Equal("", page.Field("lblHBloodGroup"))
+        Assert.Equal("23", page.Field("lblWAge"))
+        Assert.Equal(":  Dr. Asha Menon", page.Field("lblReferedto"))
+    End Sub
+
+    <Fact>
     Public Sub ShowsAPendingRequestWithItsDateAndDoctor()
         Dim page = PageClient.SignedIn("P1005")
         Assert.Equal("Request is sent, but registration is pending", page.Field("lblMsg"))
